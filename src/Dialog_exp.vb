@@ -1,18 +1,26 @@
 Public Class Dialog_exp
-    Dim custpath As String
-    Dim exports As String
+    Dim copyfrom As String
+    Dim copyto As String
     Private Sub Dialog_exp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        custpath = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dentrix Dental Systems, Inc.\Dentrix\General", "EXEPATH", Nothing) & "Cust\"
-        exports = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dentrix Dental Systems, Inc.\Dentrix\General", "DOCPATH", Nothing) & "Cust\"
-        Label1.Text = "Export the Cust folder" & Chr(13) & "from " & custpath & Chr(13) & "to " & exports
+        Dim custpath As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dentrix Dental Systems, Inc.\Dentrix\General", "EXEPATH", Nothing) & "Cust\"
+        Dim exports As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dentrix Dental Systems, Inc.\Dentrix\General", "DOCPATH", Nothing) & "Cust\"
+        SetFolders(custpath, exports)
+        Label1.Text = Me.Text & Chr(13) & "from " & copyfrom & Chr(13) & "to " & copyto
+    End Sub
+    ''' <summary>
+    ''' Export copies the Cust folder to the export folder; Dialog_imp overrides this to copy back.
+    ''' </summary>
+    Protected Overridable Sub SetFolders(ByVal custpath As String, ByVal exports As String)
+        copyfrom = custpath
+        copyto = exports
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        If My.Computer.FileSystem.DirectoryExists(custpath) Then
-            My.Computer.FileSystem.CopyDirectory(custpath, exports, True) 'replace older copies in the export folder
+        If My.Computer.FileSystem.DirectoryExists(copyfrom) Then
+            My.Computer.FileSystem.CopyDirectory(copyfrom, copyto, True) 'replace older copies of the files
             MsgBox("The operation was completed successfully.")
             Me.Close()
         Else
-            MsgBox("The folder " & custpath & " could not be located.")
+            MsgBox("The folder " & copyfrom & " could not be located.")
         End If
     End Sub
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
