@@ -4,7 +4,7 @@
 ' pointed at it, and a shown Form1 to work through as a user does.
 Public MustInherit Class Host
     Implements IDisposable
-    Const Key As String = "Software\Dentrix Dental Systems, Inc.\Dentrix\General"
+    Protected Const Key As String = "Software\Dentrix Dental Systems, Inc.\Dentrix\General"
     Protected ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "cpytest" & Guid.NewGuid().ToString("N"))
     Protected ReadOnly Cust As String = Path.Combine(Dir, "install", "Cust")
     Protected ReadOnly Exported As String = Path.Combine(Dir, "documents", "Cust")
@@ -22,10 +22,6 @@ Public MustInherit Class Host
             .SetValue("EXEPATH", Dir & "/install/")
             .SetValue("DOCPATH", Dir & "/documents/")
         End With
-    End Sub
-
-    Sub DeleteRegistryValues()
-        Microsoft.Win32.Registry.CurrentUser.DeleteSubKey(Key)
     End Sub
 
     ' Shows Form1; returns the texts of the message boxes that its Load showed.

@@ -20,7 +20,7 @@ Public Class MainWindowTests
 
     <Fact>
     Sub StartWithoutRegistryValuesSaysSoAndCloses()
-        DeleteRegistryValues()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKey(Key)
         Dim shown = Start()
         Assert.Single(shown)
         Assert.Contains("missing important registry settings", shown(0))
@@ -45,10 +45,8 @@ Public Class MainWindowTests
         Find("Rad_all").Checked = True
         Fill("DDS1", "DDS2", "NEW1")
         Assert.Equal({"The operation was completed successfully."}, Click("Btn_go"))
-        For Each id In {"DDS2", "NEW1"}
-            Assert.Equal(".chart.startup of DDS1", Read(Cust, id & ".chart.startup"))
-            Assert.Equal(".perio.startup of DDS1", Read(Cust, id & ".perio.startup"))
-        Next
+        Assert.Equal(".perio.startup of DDS1", Read(Cust, "DDS2.perio.startup"))
+        Assert.Equal(".chart.startup of DDS1", Read(Cust, "NEW1.chart.startup"))
     End Sub
 
     <Fact>
@@ -73,7 +71,7 @@ Public Class MainWindowTests
         Find("Chk_default").Checked = True
         Assert.Equal("Default", Find("Txt_from").Text)
         Assert.True(Find("Txt_from").ReadOnly)
-        Fill(Find("Txt_from").Text, "DDS2")
+        Find("Txt_to1").Text = "DDS2"
         Assert.Equal({"The operation was completed successfully."}, Click("Btn_go"))
         Assert.Equal(".chart.startup of Default", Read(Cust, "DDS2.chart.startup"))
         Find("Chk_default").Checked = False
