@@ -44,13 +44,12 @@ Public Sub cpysettings(ByVal box As String)
         ' cpysettings before use.
         extension = ".chart.startup"
         If My.Computer.FileSystem.FileExists(custpath & Txt_from.Text & extension) Then
-            ' The pattern matches every file named with the FROM ID plus a dot, including in
-            ' subfolders, but each match is then rebuilt from the custpath root.
-            For Each foundFile As String In My.Computer.FileSystem.GetFiles(custpath, FileIO.SearchOption.SearchAllSubDirectories, Txt_from.Text & ".*")
-                ' Everything from the first dot in the found path onward becomes the suffix, e.g.
-                ' DDS1.chart.startup gives .chart.startup.
-                intfindchar = foundFile.IndexOf(".")
-                extension = foundFile.Remove(0, intfindchar)
+            ' The pattern matches every file in custpath named with the FROM ID plus a dot.
+            For Each foundFile As String In My.Computer.FileSystem.GetFiles(custpath, FileIO.SearchOption.SearchTopLevelOnly, Txt_from.Text & ".*")
+                ' Everything from the first dot in the found file's name onward becomes the suffix,
+                ' e.g. DDS1.chart.startup gives .chart.startup.
+                intfindchar = My.Computer.FileSystem.GetName(foundFile).IndexOf(".")
+                extension = My.Computer.FileSystem.GetName(foundFile).Remove(0, intfindchar)
                 If My.Computer.FileSystem.FileExists(custpath & Txt_from.Text & extension) Then
                     If My.Computer.FileSystem.FileExists(tmppath & Txt_from.Text & extension) Then
                         My.Computer.FileSystem.DeleteFile(tmppath & Txt_from.Text & extension)

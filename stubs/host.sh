@@ -3,7 +3,7 @@
 # the host. Like the host's installer, it makes an install folder whose Cust/ holds settings files
 # named ID.kind.ext for two user IDs and Default, and a documents folder, and sets their paths as
 # EXEPATH and DOCPATH in Mono's per-user registry, under the key that Form1_Load reads.
-# Usage: stubs/host.sh [folder, its path without dots; default /tmp/settingshost]
+# Usage: stubs/host.sh [folder; default /tmp/settingshost]
 set -e
 dir=${1:-/tmp/settingshost}
 key=$(grep -o -m1 '"HKEY_CURRENT_USER[^"]*"' "$(dirname "$0")/../src/Form1.vb")

@@ -1,11 +1,11 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Each test gets its own host install in a new folder without dots, with the registry values
-' pointed at it, and a shown Form1 to work through as a user does.
+' Each test gets its own host install in a new folder with a dot in its name, with the registry
+' values pointed at it, and a shown Form1 to work through as a user does.
 Public MustInherit Class Host
     Implements IDisposable
     Protected Const Key As String = "Software\Dentrix Dental Systems, Inc.\Dentrix\General"
-    Protected ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "cpytest" & Guid.NewGuid().ToString("N"))
+    Protected ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "cpy.test" & Guid.NewGuid().ToString("N"))
     Protected ReadOnly Cust As String = Path.Combine(Dir, "install", "Cust")
     Protected ReadOnly Exported As String = Path.Combine(Dir, "documents", "Cust")
     Protected Form As WindowsApplication1.Form1

@@ -43,6 +43,8 @@ Public Class MainWindowTests
     Sub CopiesAllSettings()
         Start()
         Find("Rad_all").Checked = True
+        Directory.CreateDirectory(Path.Combine(Cust, "old"))
+        File.WriteAllText(Path.Combine(Cust, "old", "DDS1.old.layout"), "")
         Fill("DDS1", "DDS2", "NEW1")
         Assert.Equal({"The operation was completed successfully."}, Click("Btn_go"))
         Assert.Equal(".perio.startup of DDS1", Read(Cust, "DDS2.perio.startup"))
