@@ -3,7 +3,7 @@ Public Class Form1
     Dim custpath As String
     Dim exports As String
     Dim extension As String = ".chart.startup"
-    Dim tmppath As String = "C:\Documents and Settings\"
+    Dim tmppath As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\"
     ''' <summary>
     ''' Set when the FROM settings are missing; later targets are then skipped, and Btn_go_Click
     ''' clears it.
