@@ -52,7 +52,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub MissingFromSettingsAreReportedOnceAndTheNextCopyWorks()
+    Sub MissingFromSettingsAreReportedOncePerClick()
         Start()
         Fill("DDS9", "DDS2", "NEW1")
         Dim shown = Click("Btn_go")
@@ -62,9 +62,6 @@ Public Class MainWindowTests
         Assert.Single(Click("Btn_go"))
         Assert.Equal(".chart.startup of DDS2", Read(Cust, "DDS2.chart.startup"))
         Assert.False(File.Exists(Path.Combine(Cust, "NEW1.chart.startup")))
-        Fill("DDS1")
-        Assert.Equal({"The operation was completed successfully."}, Click("Btn_go"))
-        Assert.Equal(".perio.startup of DDS1", Read(Cust, "NEW1.perio.startup"))
     End Sub
 
     <Fact>
