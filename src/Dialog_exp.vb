@@ -5,7 +5,7 @@ Public Class Dialog_exp
         Dim custpath As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dentrix Dental Systems, Inc.\Dentrix\General", "EXEPATH", Nothing) & "Cust\"
         Dim exports As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Dentrix Dental Systems, Inc.\Dentrix\General", "DOCPATH", Nothing) & "Cust\"
         SetFolders(custpath, exports)
-        Label1.Text = Me.Text & Chr(13) & "from " & copyfrom & Chr(13) & "to " & copyto
+        Label1.Text = Me.Text & vbCr & "from " & copyfrom & vbCr & "to " & copyto
     End Sub
     ''' <summary>
     ''' Export copies the Cust folder to the export folder; Dialog_imp overrides this to copy back.

@@ -108,7 +108,7 @@ Public Sub cpysettings(ByVal box As String)
         Dialog_imp.Select()
     End Sub
     Private Sub Menu_abt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_abt.Click
-        MsgBox("Chart Settings Copier" & Chr(13) & "Version 2.5.0.1" & Chr(13) & "Copyright BRIVINO", 64, Nothing)
+        MsgBox("Chart Settings Copier" & vbCr & "Version 2.5.0.1" & vbCr & "Copyright BRIVINO", MsgBoxStyle.Information, Nothing)
     End Sub
 
     Private Sub Chk_default_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_default.CheckedChanged
